@@ -1,0 +1,52 @@
+Imports DTO
+Imports DAL
+
+Public Class VendasBLL
+    Implements iVendas(Of Venda)
+
+
+    Public Function Salvar(ByVal obj As Venda) As Boolean Implements iVendas(Of Venda).Salvar
+        ' lista com os valores que serao salvos no banco
+        Dim parametros As New List(Of String)
+
+        ' objeto de acesso a dados
+        Dim Acesso As AcessoDados
+
+        'objeto que vai armazenar a instruçao sql
+        Dim Sql As New Text.StringBuilder
+
+        'Montamos o array de string com os valores que serao salvos
+        parametros.Add(obj.loja)
+        parametros.Add(obj.data)
+        parametros.Add(obj.hora)
+        parametros.Add(Replace(obj.pago.ToString, ",", "."))
+        parametros.Add(obj.forma.cod)
+        parametros.Add(Replace(obj.desconto.ToString, ",", "."))
+        parametros.Add(obj.caixa)
+        parametros.Add(obj.referencia)
+        parametros.Add(Replace(obj.troco, ",", "."))
+
+        Acesso = New AcessoDados
+
+        If obj.acao = 1 Then 'INSERT
+            Sql.Append("INSERT INTO Vendas ")
+            Sql.Append("(loja,data,hora,pago,ref_forma,desc,caixa,ref_pedido,troco) ")
+            Sql.AppendFormat("VALUES ( {0}, '{1}', '{2}', '{3}', '{4}', '{5}', '{6}', '{7}', '{8}')", parametros.ToArray)
+
+        ElseIf obj.acao = 2 Then 'UPDATE
+            Sql.Append("UPDATE Vendas SET")
+            Sql.AppendFormat("cod_funcionario = '{0}',data = '{1}',hora = '{2}',pago = '{3}',cod_forma = '{4}',", parametros.ToArray)
+            Sql.AppendFormat("desc = '{5}',cod_pessoa = '{6}',caixa = '{7}',cod_pedido = '{8}',troco = '{9}'", parametros.ToArray)
+            Sql.AppendFormat("where cod_venda = " & obj.cod)
+
+        ElseIf obj.acao = 3 Then 'DELETE
+            Sql.Append("DELETE from Carrinho WHERE cod_venda= " & obj.cod & "")
+
+        End If
+        Acesso.ExecuteQuery(Sql.ToString)
+
+        Return True
+
+    End Function
+
+End Class

@@ -1,0 +1,3 @@
+Public Interface iContato(Of T)
+    Function Salvar(ByVal obj As T) As Boolean
+End Interface

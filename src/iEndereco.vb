@@ -1,0 +1,3 @@
+Public Interface iEndereco(Of T)
+    Function Salvar(obj As T) As Boolean
+End Interface

@@ -1,0 +1,6 @@
+Public Interface iFornecedor(Of T)
+    Function Salvar(ByVal obj As T) As Boolean
+    Function Consultar(ByVal obj As T) As List(Of T)
+    Function Selecionar(ByVal cod As Integer) As T
+    Function GetUltimoCodigo() As Integer
+End Interface

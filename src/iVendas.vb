@@ -1,0 +1,3 @@
+Public Interface iVendas(Of T)
+    Function Salvar(ByVal obj As T) As Boolean
+End Interface
