@@ -1,0 +1,3 @@
+Public Class Forma
+    Public Property cod As Integer
+End Class
