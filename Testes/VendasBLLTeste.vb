@@ -5,11 +5,16 @@ Public Class VendasBLLTeste
         AcessoDados.Conexao = "Data Source=" & IO.Path.GetTempFileName()
     End Sub
 
-    Private Function Gravar(ByVal acao As Integer, ByVal cod As Integer, ByVal loja As Integer, ByVal pago As Double) As Boolean
-        Dim venda As New Venda With {.acao = acao, .cod = cod, .loja = loja, .data = "15/12/2026", .hora = "10:30",
-            .pago = pago, .desconto = 1.5, .caixa = 3, .referencia = 7, .troco = 0.25}
-        venda.forma.cod = 2
+    ' venda de valores distintos em cada coluna, tirados de n
+    Private Function Gravar(ByVal acao As Integer, ByVal cod As Integer, ByVal n As Integer) As Boolean
+        Dim venda As New Venda With {.acao = acao, .cod = cod, .loja = n, .data = n & "/12/2026", .hora = "10:" & n,
+            .pago = n + 0.5, .desconto = n + 0.25, .caixa = n + 2, .referencia = n + 3, .troco = n + 0.75}
+        venda.forma.cod = n + 1
         Return New VendasBLL().Salvar(venda)
+    End Function
+
+    Private Function Esperado(ByVal n As Integer) As Object()
+        Return New Object() {CLng(n), n & "/12/2026", "10:" & n, n + 0.5, CLng(n + 1), n + 0.25, CLng(n + 2), CLng(n + 3), n + 0.75}
     End Function
 
     ' a linha da venda, ou Nothing quando nao existe
@@ -31,8 +36,17 @@ Public Class VendasBLLTeste
     <Fact>
     Public Sub InsertGravaVendaComPontoDecimal()
         CultureInfo.CurrentCulture = New CultureInfo("pt-BR")
-        Assert.True(Gravar(1, 0, 1, 50.5))
-        Assert.Equal(New Object() {1L, "15/12/2026", "10:30", 50.5, 2L, 1.5, 3L, 7L, 0.25}, Linha(1))
+        Assert.True(Gravar(1, 0, 1))
+        Assert.Equal(Esperado(1), Linha(1))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateAlteraSoAVendaDoCodigo()
+        Gravar(1, 0, 1)
+        Gravar(1, 0, 2)
+        Assert.True(Gravar(2, 1, 5))
+        Assert.Equal(Esperado(5), Linha(1))
+        Assert.Equal(Esperado(2), Linha(2))
     End Sub
 
 End Class

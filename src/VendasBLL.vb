@@ -34,9 +34,9 @@ Public Class VendasBLL
             Sql.AppendFormat("VALUES ( {0}, '{1}', '{2}', '{3}', '{4}', '{5}', '{6}', '{7}', '{8}')", parametros.ToArray)
 
         ElseIf obj.acao = 2 Then 'UPDATE
-            Sql.Append("UPDATE Vendas SET")
-            Sql.AppendFormat("cod_funcionario = '{0}',data = '{1}',hora = '{2}',pago = '{3}',cod_forma = '{4}',", parametros.ToArray)
-            Sql.AppendFormat("desc = '{5}',cod_pessoa = '{6}',caixa = '{7}',cod_pedido = '{8}',troco = '{9}'", parametros.ToArray)
+            Sql.Append("UPDATE Vendas SET ")
+            Sql.AppendFormat("loja = '{0}',data = '{1}',hora = '{2}',pago = '{3}',ref_forma = '{4}',", parametros.ToArray)
+            Sql.AppendFormat("desc = '{5}',caixa = '{6}',ref_pedido = '{7}',troco = '{8}' ", parametros.ToArray)
             Sql.AppendFormat("where cod_venda = " & obj.cod)
 
         ElseIf obj.acao = 3 Then 'DELETE
