@@ -49,4 +49,16 @@ Public Class VendasBLLTeste
         Assert.Equal(Esperado(2), Linha(2))
     End Sub
 
+    <Fact>
+    Public Sub DeleteExcluiSoAVendaENoActionNadaMuda()
+        Gravar(1, 0, 1)
+        Gravar(1, 0, 2)
+        Assert.True(Gravar(3, 1, 1))
+        Assert.Null(Linha(1))
+        Assert.Equal(Esperado(2), Linha(2))
+        Assert.True(Gravar(0, 2, 5))
+        Assert.Equal(Esperado(2), Linha(2))
+        Assert.Null(Linha(3))
+    End Sub
+
 End Class

@@ -40,7 +40,7 @@ Public Class VendasBLL
             Sql.AppendFormat("where cod_venda = " & obj.cod)
 
         ElseIf obj.acao = 3 Then 'DELETE
-            Sql.Append("DELETE from Carrinho WHERE cod_venda= " & obj.cod & "")
+            Sql.Append("DELETE from Vendas WHERE cod_venda= " & obj.cod & "")
 
         End If
         Acesso.ExecuteQuery(Sql.ToString)
