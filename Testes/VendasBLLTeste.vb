@@ -7,14 +7,14 @@ Public Class VendasBLLTeste
 
     ' venda de valores distintos em cada coluna, tirados de n
     Private Function Gravar(ByVal acao As Integer, ByVal cod As Integer, ByVal n As Integer) As Boolean
-        Dim venda As New Venda With {.acao = acao, .cod = cod, .loja = n, .data = n & "/12/2026", .hora = "10:" & n,
+        Dim venda As New Venda With {.acao = acao, .cod = cod, .loja = n, .data = n & " dez '26", .hora = "10:" & n,
             .pago = n + 0.5, .desconto = n + 0.25, .caixa = n + 2, .referencia = n + 3, .troco = n + 0.75}
         venda.forma.cod = n + 1
         Return New VendasBLL().Salvar(venda)
     End Function
 
     Private Function Esperado(ByVal n As Integer) As Object()
-        Return New Object() {CLng(n), n & "/12/2026", "10:" & n, n + 0.5, CLng(n + 1), n + 0.25, CLng(n + 2), CLng(n + 3), n + 0.75}
+        Return New Object() {CLng(n), n & " dez '26", "10:" & n, n + 0.5, CLng(n + 1), n + 0.25, CLng(n + 2), CLng(n + 3), n + 0.75}
     End Function
 
     ' a linha da venda, ou Nothing quando nao existe

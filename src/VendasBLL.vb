@@ -31,19 +31,19 @@ Public Class VendasBLL
         If obj.acao = 1 Then 'INSERT
             Sql.Append("INSERT INTO Vendas ")
             Sql.Append("(loja,data,hora,pago,ref_forma,desc,caixa,ref_pedido,troco) ")
-            Sql.AppendFormat("VALUES ( {0}, '{1}', '{2}', '{3}', '{4}', '{5}', '{6}', '{7}', '{8}')", parametros.ToArray)
+            Sql.Append("VALUES ( $0, $1, $2, $3, $4, $5, $6, $7, $8)")
 
         ElseIf obj.acao = 2 Then 'UPDATE
             Sql.Append("UPDATE Vendas SET ")
-            Sql.AppendFormat("loja = '{0}',data = '{1}',hora = '{2}',pago = '{3}',ref_forma = '{4}',", parametros.ToArray)
-            Sql.AppendFormat("desc = '{5}',caixa = '{6}',ref_pedido = '{7}',troco = '{8}' ", parametros.ToArray)
+            Sql.Append("loja = $0,data = $1,hora = $2,pago = $3,ref_forma = $4,")
+            Sql.Append("desc = $5,caixa = $6,ref_pedido = $7,troco = $8 ")
             Sql.AppendFormat("where cod_venda = " & obj.cod)
 
         ElseIf obj.acao = 3 Then 'DELETE
             Sql.Append("DELETE from Vendas WHERE cod_venda= " & obj.cod & "")
 
         End If
-        Acesso.ExecuteQuery(Sql.ToString)
+        Acesso.ExecuteQuery(Sql.ToString, parametros.ToArray)
 
         Return True
 
