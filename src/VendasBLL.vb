@@ -28,18 +28,18 @@ Public Class VendasBLL
 
         Acesso = New AcessoDados
 
-        If obj.acao = 1 Then 'INSERT
+        If obj.acao = FlagAcao.Insert Then
             Sql.Append("INSERT INTO Vendas ")
             Sql.Append("(loja,data,hora,pago,ref_forma,desc,caixa,ref_pedido,troco) ")
             Sql.Append("VALUES ( $0, $1, $2, $3, $4, $5, $6, $7, $8)")
 
-        ElseIf obj.acao = 2 Then 'UPDATE
+        ElseIf obj.acao = FlagAcao.Update Then
             Sql.Append("UPDATE Vendas SET ")
             Sql.Append("loja = $0,data = $1,hora = $2,pago = $3,ref_forma = $4,")
             Sql.Append("desc = $5,caixa = $6,ref_pedido = $7,troco = $8 ")
             Sql.AppendFormat("where cod_venda = " & obj.cod)
 
-        ElseIf obj.acao = 3 Then 'DELETE
+        ElseIf obj.acao = FlagAcao.Delete Then
             Sql.Append("DELETE from Vendas WHERE cod_venda= " & obj.cod & "")
 
         End If
