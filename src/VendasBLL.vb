@@ -37,10 +37,10 @@ Public Class VendasBLL
             Sql.Append("UPDATE Vendas SET ")
             Sql.Append("loja = $0,data = $1,hora = $2,pago = $3,ref_forma = $4,")
             Sql.Append("desc = $5,caixa = $6,ref_pedido = $7,troco = $8 ")
-            Sql.AppendFormat("where cod_venda = " & obj.cod)
+            Sql.Append("where cod_venda = " & obj.cod)
 
         ElseIf obj.acao = FlagAcao.Delete Then
-            Sql.Append("DELETE from Vendas WHERE cod_venda= " & obj.cod & "")
+            Sql.Append("DELETE from Vendas WHERE cod_venda= " & obj.cod)
 
         End If
         Acesso.ExecuteQuery(Sql.ToString, parametros.ToArray)
